@@ -227,6 +227,7 @@ Public Class FrmPrincipale
         TXTToolStripMenuItem.Checked = False
         RTFToolStripMenuItem.Checked = False
         DOCXToolStripMenuItem.Checked = False
+        XMLToolStripMenuItem.Checked = False
     End Sub
 
     ''' <summary>
@@ -246,6 +247,8 @@ Public Class FrmPrincipale
         TXTToolStripMenuItem.Checked = False
         RTFToolStripMenuItem.Checked = False
         DOCXToolStripMenuItem.Checked = False
+        XMLToolStripMenuItem.Checked = False
+        ALlFilesToolStripMenuItem.Checked = False
     End Sub
 
 
@@ -677,8 +680,9 @@ Public Class FrmPrincipale
         Return ""
     End Function
     ''' <summary>
-    ''' Returns the text after the last backslash, scanning from the end. "C:\Foto\mare.jpg" gives
-    ''' "mare.jpg". A string with no backslash, or an empty one, gives "".
+    ''' Returns the text after the last backslash or platform directory separator, scanning from the
+    ''' end. "C:\Foto\mare.jpg" and "/foto/mare.jpg" give "mare.jpg". A string with neither, or an
+    ''' empty one, gives "".
     ''' </summary>
     Private Function estrai_nome_file(ByVal DIR As String) As String
         Dim Lettera As String
@@ -695,7 +699,7 @@ Public Class FrmPrincipale
             ' Cont runs 0, 1, 2…, so positions are read from Cont1 down to 1, since Mid is
             ' 1-based. For a 10-character path the first character read is at position 10.
             Lettera = Mid(DIR, Cont1 - Cont, 1)
-            If Lettera = "\" Then Return Nome
+            If Lettera = "\" Or Lettera = Path.DirectorySeparatorChar Then Return Nome
             Nome = Lettera + Nome
         Next
         Return ""
@@ -759,6 +763,8 @@ Public Class FrmPrincipale
         NomeDir = "nome"
         Dirsub = "dir"
         Selezionato = "tutti"
+        ' Under Mono a click on the box raises the Click of its hosted TextBox, not its own.
+        AddHandler InsertToolStripMenuItem11.TextBox.Click, AddressOf InsertToolStripMenuItem11_Click
 
     End Sub
 
