@@ -38,6 +38,12 @@ Friend Module Ui
         Return CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
     End Function
 
+    ''' <summary>Types a full path as the file name of a save dialog and clicks Save.</summary>
+    Friend Sub SaveAs(ByVal dialog As Form, ByVal file As String)
+        Controls(dialog).OfType(Of ComboBox)().First(Function(c) c.Text = "Documento.txt").Text = file
+        Press(dialog, "Save")
+    End Sub
+
     Friend Iterator Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
         For Each c As Control In parent.Controls
             Yield c
