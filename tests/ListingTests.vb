@@ -2,24 +2,7 @@ Imports System.Reflection
 Imports print_your_list
 
 Public Class ListingTests
-    Implements IDisposable
-
-    Private ReadOnly frm As New FrmPrincipale
-    Private ReadOnly folder As String = Ui.NewFolder()
-
-    Public Sub New()
-        frm.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        frm.ResetToolStripMenuItem.PerformClick()
-        frm.Dispose()
-        Directory.Delete(folder, True)
-    End Sub
-
-    Private Function Listed() As String()
-        Return frm.ListBoxLista.Items.Cast(Of String).ToArray()
-    End Function
+    Inherits FormTests
 
     Private Function Sorted() As String()
         Return Listed().OrderBy(Function(s) s, StringComparer.Ordinal).ToArray()

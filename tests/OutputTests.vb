@@ -5,22 +5,7 @@ Imports System.Reflection
 Imports print_your_list
 
 Public Class OutputTests
-    Implements IDisposable
-
-    Private ReadOnly frm As New FrmPrincipale
-    Private ReadOnly folder As String = Ui.NewFolder()
-
-    Public Sub New()
-        frm.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If Not frm.IsDisposed Then
-            frm.ResetToolStripMenuItem.PerformClick()
-            frm.Dispose()
-        End If
-        Directory.Delete(folder, True)
-    End Sub
+    Inherits FormTests
 
     Private Function Field(ByVal name As String) As Object
         Return GetType(FrmPrincipale).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
@@ -29,10 +14,6 @@ Public Class OutputTests
     Private Sub Open()
         Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder)
     End Sub
-
-    Private Function Listed() As String()
-        Return frm.ListBoxLista.Items.Cast(Of String).ToArray()
-    End Function
 
     ''' <summary>Clicks item and answers the dialogs that follow; returns what each one was.</summary>
     Private Function Click(ByVal item As ToolStripItem, ByVal answer As String, Optional ByVal file As String = Nothing) As List(Of String)

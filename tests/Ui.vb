@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports print_your_list
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -79,3 +80,27 @@ Friend Module Ui
         Return folder
     End Function
 End Module
+
+''' <summary>A shown main form and a new folder to list, both dropped after each test.</summary>
+Public MustInherit Class FormTests
+    Implements IDisposable
+
+    Protected ReadOnly frm As New FrmPrincipale
+    Protected ReadOnly folder As String = NewFolder()
+
+    Public Sub New()
+        frm.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not frm.IsDisposed Then
+            frm.ResetToolStripMenuItem.PerformClick()
+            frm.Dispose()
+        End If
+        Directory.Delete(folder, True)
+    End Sub
+
+    Protected Function Listed() As String()
+        Return frm.ListBoxLista.Items.Cast(Of String).ToArray()
+    End Function
+End Class
