@@ -11,7 +11,7 @@ Public Class ListingTests
     <Fact>
     Public Sub Open_lists_the_folder_by_bare_name_and_shows_it_in_the_title_and_Cancel_keeps_the_list()
         frm.ListBoxLista.Items.Add("old")
-        Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder)
+        Open()
         Assert.Equal({"a.jpg", "b.bmp", "c.gif", "d.png", "e.txt", "f.docx", "g.rtf", "h.xml", "i.pdf", "noext"}, Sorted())
         Assert.EndsWith(": " & folder, frm.Text)
 
@@ -28,7 +28,7 @@ Public Class ListingTests
     Public Sub Name_and_Directory_lists_full_paths()
         frm.RBnamedir.Checked = True
         frm.PNGToolStripMenuItem.PerformClick()
-        Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder)
+        Open()
         Assert.Equal({Path.Combine(folder, "d.png")}, Listed())
     End Sub
 
@@ -36,7 +36,7 @@ Public Class ListingTests
     Public Sub SubDirectory_includes_the_files_of_the_subfolders()
         frm.RBmoredir.Checked = True
         frm.JPGToolStripMenuItem.PerformClick()
-        Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder)
+        Open()
         Assert.Equal({"a.jpg", "j.jpg"}, Sorted())
     End Sub
 
@@ -56,12 +56,12 @@ Public Class ListingTests
         For Each choice In filters
             choice.Key.PerformClick()
             Assert.Equal({choice.Key}, filters.Keys.Where(Function(i) i.Checked).Concat({frm.ALlFilesToolStripMenuItem}.Where(Function(i) i.Checked)))
-            Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder)
+            Open()
             Assert.Equal(choice.Value, Listed())
         Next
         frm.ALlFilesToolStripMenuItem.PerformClick()
         Assert.Empty(filters.Keys.Where(Function(i) i.Checked))
-        Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder)
+        Open()
         Assert.Equal(10, Listed().Length)
     End Sub
 
@@ -71,12 +71,12 @@ Public Class ListingTests
             frm.InsertToolStripMenuItem11.Text = typed
             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.InsertToolStripMenuItem11.TextBox, {EventArgs.Empty})
             Assert.False(frm.ALlFilesToolStripMenuItem.Checked)
-            Dim messages = Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder)
+            Dim messages = Open()
             Assert.Equal({"inserito"}, messages)
             Assert.Equal({"i.pdf"}, Listed())
         Next
         frm.InsertToolStripMenuItem11.Text = ""
-        Assert.Equal({"inserito", "The estention is empty or null. [2]"}, Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder))
+        Assert.Equal({"inserito", "The estention is empty or null. [2]"}, Open())
         Assert.Empty(Listed())
     End Sub
 

@@ -11,10 +11,6 @@ Public Class OutputTests
         Return GetType(FrmPrincipale).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)
     End Function
 
-    Private Sub Open()
-        Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder)
-    End Sub
-
     ''' <summary>Clicks item and answers the dialogs that follow; returns what each one was.</summary>
     Private Function Click(ByVal item As ToolStripItem, ByVal answer As String, Optional ByVal file As String = Nothing) As List(Of String)
         Dim shown As New List(Of String)

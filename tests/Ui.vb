@@ -100,6 +100,11 @@ Public MustInherit Class FormTests
         Directory.Delete(folder, True)
     End Sub
 
+    ''' <summary>Opens the test folder through the Open button; returns the messages shown.</summary>
+    Protected Function Open() As List(Of String)
+        Return Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, folder)
+    End Function
+
     Protected Function Listed() As String()
         Return frm.ListBoxLista.Items.Cast(Of String).ToArray()
     End Function
