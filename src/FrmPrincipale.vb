@@ -35,6 +35,10 @@ Public Class FrmPrincipale
     ''' </summary>
     Dim pd As New PrintDocument
     ''' <summary>
+    ''' Index of the first list item of the next page to print.
+    ''' </summary>
+    Dim RigaPagina As Integer
+    ''' <summary>
     ''' True when there is nothing to save. The open handlers set it to False, and a completed save
     ''' or a reset sets it back. FormClosed asks to save only while it is False.
     ''' </summary>
@@ -269,7 +273,11 @@ Public Class FrmPrincipale
         ListBoxLista.Items.Clear()
         DirectoryDB = FolderBrowserDialog1.SelectedPath
         Me.Text = "Print Your List - Luca Bianchi 2021 - : " & DirectoryDB
-        Elenca_File(DirectoryDB)
+        Try
+            Elenca_File(DirectoryDB)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
         salvato = False
     End Sub
 
@@ -279,7 +287,7 @@ Public Class FrmPrincipale
     ''' (NomeDir: "nome" adds the bare name, any other value the full path). Items are appended, so
     ''' callers clear the list first. The checks are separate Ifs, but Selezionato holds one key, so
     ''' at most one block adds items. Exceptions from GetFiles, such as an unreadable subfolder,
-    ''' propagate to the click handler.
+    ''' propagate to the click handler, which shows their message and keeps what was listed.
     ''' </summary>
     Private Sub Elenca_File(ByVal directory As String)
         If directory = "" Then
@@ -289,8 +297,6 @@ Public Class FrmPrincipale
         ' Typed-extension mode. Either empty check stops the listing with a message and leaves the
         ' list empty, yet the caller still marks the list as unsaved.
         If Selezionato = "inserito" Then
-
-            MsgBox("inserito")
 
             If Testo = "" Then
                 MsgBox("The estention is empty or null. [2]")
@@ -318,7 +324,6 @@ Public Class FrmPrincipale
             Else
                 If NomeDir = "nome" Then
                     For Each Fname As String In My.Computer.FileSystem.GetFiles(directory, FileIO.SearchOption.SearchAllSubDirectories, "*" & Testo)
-                        MsgBox(Fname)
                         ListBoxLista.Items.Add(estrai_nome_file(Fname))
                     Next
                 Else
@@ -804,7 +809,11 @@ Public Class FrmPrincipale
         ListBoxLista.Items.Clear()
         DirectoryDB = FolderBrowserDialog1.SelectedPath
         Me.Text = "Print Your List - Luca Bianchi 2021 - : " & DirectoryDB
-        Elenca_File(DirectoryDB)
+        Try
+            Elenca_File(DirectoryDB)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
         salvato = False
     End Sub
 
@@ -819,11 +828,13 @@ Public Class FrmPrincipale
 
     ''' <summary>
     ''' Always prints with Arial 8, whatever font was chosen. The PrintPage handler is attached to
-    ''' the shared pd on each call. Errors are shown in a message box with the stack trace.
+    ''' the shared pd once, whatever the number of calls. Errors are shown in a message box with the
+    ''' stack trace.
     ''' </summary>
     Private Sub print()
         Try
             PrintFont = New Font("Arial", 8)
+            RemoveHandler pd.PrintPage, AddressOf pd_PrintElenco
             AddHandler pd.PrintPage, AddressOf pd_PrintElenco
             pd.Print()
         Catch ex As Exception
@@ -831,31 +842,37 @@ Public Class FrmPrincipale
         End Try
     End Sub
     ''' <summary>
-    ''' Draws every list item on a single page, starting at (20, 20) and moving down. HasMorePages
-    ''' is never set, so there is no second page and lines below the bottom edge are not printed.
-    ''' Line spacing follows the form's font height, not PrintFont: with a height of 13, lines sit
-    ''' at y = 20, 33, 46 and so on.
+    ''' Draws the list items from RigaPagina on, starting at (20, 20) and moving down by the height
+    ''' of PrintFont. An item that would pass the bottom margin starts the next page; after the
+    ''' last item RigaPagina goes back to 0 for the next print.
     ''' </summary>
     Private Sub pd_PrintElenco(ByVal sender As Object, ByVal ev As Drawing.Printing.PrintPageEventArgs)
-        Dim POSY As Long
+        Dim POSY As Single
         Dim POSX As Long
         Dim Ciclo As Integer
+        Dim Fondo As Single = ev.MarginBounds.Bottom
+        ' Mono draws a printed page, but not a preview, in points instead of hundredths of an inch.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not pd.PrintController.IsPreview Then Fondo = Fondo * 72 / 100
         POSY = 20
         POSX = 20
         Try
-            For Ciclo = 0 To ListBoxLista.Items.Count - 1
+            For Ciclo = RigaPagina To ListBoxLista.Items.Count - 1
+                If Ciclo > RigaPagina AndAlso POSY + PrintFont.GetHeight(ev.Graphics) > Fondo Then
+                    RigaPagina = Ciclo
+                    ev.HasMorePages = True
+                    Exit Sub
+                End If
                 ev.Graphics.DrawString(ListBoxLista.Items(Ciclo).ToString(), PrintFont, Brushes.Black, CSng(POSX), CSng(POSY), New StringFormat())
-                POSY = POSY + Me.Font.Height
+                POSY = POSY + PrintFont.GetHeight(ev.Graphics)
             Next
+            RigaPagina = 0
         Catch ex As Exception
             MessageBox.Show(ex.Message + Environment.NewLine + ex.StackTrace)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Shows the shared document in a preview dialog sized to the primary screen. When the dialog
-    ''' closes, the whole form closes too. That runs FormClosed and its save prompt if the list is
-    ''' unsaved.
+    ''' Shows the shared document in a preview dialog sized to the primary screen.
     ''' </summary>
     Private Sub Prewiev()
 
@@ -864,12 +881,12 @@ Public Class FrmPrincipale
             ' object.
             If FS Then PrintFont = FontScelto Else PrintFont = New Font("Arial", 8)
             Dim dlg As PrintPreviewDialog = New PrintPreviewDialog
+            RemoveHandler pd.PrintPage, AddressOf pd_PrintElenco
             AddHandler pd.PrintPage, AddressOf pd_PrintElenco
             dlg.Document = pd
             dlg.Height = Screen.PrimaryScreen.Bounds.Height
             dlg.Width = Screen.PrimaryScreen.Bounds.Width
             dlg.ShowDialog()
-            Me.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message + Environment.NewLine + ex.StackTrace)
         End Try
@@ -891,14 +908,13 @@ Public Class FrmPrincipale
 
     ''' <summary>
     ''' Setting RBnome and RBdir1 raises their CheckedChanged handlers only if they were not already
-    ''' checked, so the fields are also set directly below. Checking ALlFilesToolStripMenuItem from
-    ''' code does not run its Click handler, so Selezionato and the other menu checks keep their
-    ''' values.
+    ''' checked, so the fields are also set directly below. The All Files handler sets the filter
+    ''' and its menu checks.
     ''' </summary>
     Private Sub ResetToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetToolStripButton1.Click
         RBnome.Checked = True
         RBdir1.Checked = True
-        ALlFilesToolStripMenuItem.Checked = True
+        ALlFilesToolStripMenuItem_Click(sender, e)
         NomeDir = "nome"
         Dirsub = "dir"
         ListBoxLista.Items.Clear()
@@ -923,7 +939,7 @@ Public Class FrmPrincipale
     Private Sub ResetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetToolStripMenuItem.Click
         RBnome.Checked = True
         RBdir1.Checked = True
-        ALlFilesToolStripMenuItem.Checked = True
+        ALlFilesToolStripMenuItem_Click(sender, e)
         NomeDir = "nome"
         Dirsub = "dir"
         ListBoxLista.Items.Clear()
@@ -947,7 +963,7 @@ Public Class FrmPrincipale
         Next
 
         SaveFileDialog1.AddExtension = True
-        SaveFileDialog1.Filter = "Testo txt |.txt"
+        SaveFileDialog1.Filter = "Testo txt |*.txt"
         SaveFileDialog1.FileName = "Documento.txt"
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
         Dim DirDoc As String
@@ -970,6 +986,7 @@ Public Class FrmPrincipale
         ' Cancel keeps the previous font and FS as they were.
         If FontDialog1.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
         FS = True
-        FontScelto = FontDialog1.Font
+        ' A copy: Mono's dialog disposes the font it returned once another size is picked in it.
+        FontScelto = FontDialog1.Font.Clone()
     End Sub
 End Class

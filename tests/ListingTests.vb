@@ -25,6 +25,15 @@ Public Class ListingTests
     End Sub
 
     <Fact>
+    Public Sub A_folder_that_cannot_be_read_gives_its_message_instead_of_failing()
+        Dim gone = Path.Combine(folder, "sub")
+        Dim messages = Ui.Open(frm.OpenToolStripButton1, frm.FolderBrowserDialog1, gone, Sub() Directory.Delete(gone, True))
+        Assert.Contains(gone, messages.Single())
+        Assert.Empty(Listed())
+        Assert.EndsWith(": " & gone, frm.Text)
+    End Sub
+
+    <Fact>
     Public Sub Name_and_Directory_lists_full_paths()
         frm.RBnamedir.Checked = True
         frm.PNGToolStripMenuItem.PerformClick()
@@ -71,12 +80,14 @@ Public Class ListingTests
             frm.InsertToolStripMenuItem11.Text = typed
             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.InsertToolStripMenuItem11.TextBox, {EventArgs.Empty})
             Assert.False(frm.ALlFilesToolStripMenuItem.Checked)
-            Dim messages = Open()
-            Assert.Equal({"inserito"}, messages)
+            Assert.Empty(Open())
             Assert.Equal({"i.pdf"}, Listed())
         Next
+        frm.RBmoredir.Checked = True
+        Assert.Empty(Open())
+        Assert.Equal({"i.pdf", "l.pdf"}, Sorted())
         frm.InsertToolStripMenuItem11.Text = ""
-        Assert.Equal({"inserito", "The estention is empty or null. [2]"}, Open())
+        Assert.Equal({"The estention is empty or null. [2]"}, Open())
         Assert.Empty(Listed())
     End Sub
 

@@ -70,7 +70,11 @@ Public Class OutputTests
     End Sub
 
     <Fact>
-    Public Sub Preview_uses_the_chosen_font_and_a_cancelled_choice_keeps_it()
+    Public Sub Preview_lays_the_list_out_in_the_chosen_font_and_a_cancelled_choice_keeps_it()
+        For i = 1 To 40
+            IO.File.WriteAllText(Path.Combine(folder, "n" & i & ".txt"), "")
+        Next
+        Open()
         Ui.Answer(Sub(f)
                       Ui.Controls(f).OfType(Of ListBox)().First(Function(l) l.Items.Contains("20")).SelectedItem = "20"
                       Ui.Press(f, "OK")
@@ -82,38 +86,49 @@ Public Class OutputTests
                   End Sub)
         frm.FontToolStripMenuItem.PerformClick()
         Dim used As Font = Nothing
-        Ui.Answer(Sub(f)
-                      used = Field("PrintFont")
-                      f.Close()
-                  End Sub)
+        Dim pages = 0
+        Dim document As PrintDocument = Field("pd")
+        AddHandler document.BeginPrint, Sub() pages = 0
+        AddHandler document.PrintPage, Sub() pages += 1
+        Dim t = Ui.Answer(Sub(f)
+                              used = Field("PrintFont")
+                              f.Close()
+                          End Sub, repeat:=True)
         frm.PreviewToolStripMenuItem.PerformClick()
+        t.Stop()
         Assert.Equal(20, used.SizeInPoints)
+        Assert.Equal(2, pages)
     End Sub
 
     <Fact>
-    Public Sub Preview_shows_the_list_and_closing_it_closes_the_window_after_asking_to_save()
+    Public Sub Preview_shows_the_list_and_closing_it_keeps_the_window()
         Open()
         Dim document As PrintDocument = Nothing
-        Dim shown As List(Of String) = Nothing
-        Ui.Answer(Sub(f)
-                      document = CType(f, PrintPreviewDialog).Document
-                      shown = New List(Of String)
-                      Ui.Answer(Sub(m)
-                                    shown.Add(Ui.Message(m))
-                                    Ui.Press(m, "No")
-                                End Sub)
-                      f.Close()
-                  End Sub)
+        Dim shown As New List(Of String)
+        Dim t = Ui.Answer(Sub(f)
+                              If TypeOf f Is PrintPreviewDialog Then
+                                  document = CType(f, PrintPreviewDialog).Document
+                                  f.Close()
+                              Else
+                                  shown.Add(Ui.Message(f))
+                                  Ui.Press(f, "No")
+                              End If
+                          End Sub, repeat:=True)
         frm.PreviewToolStripMenuItem.PerformClick()
+        t.Stop()
         Assert.Same(Field("pd"), document)
-        Assert.Equal({"Save the list?"}, shown)
-        Assert.True(frm.IsDisposed)
+        Assert.Empty(shown)
+        Assert.False(frm.IsDisposed)
+        Assert.Equal(10, Listed().Length)
     End Sub
 
     <Fact>
     Public Sub Print_puts_the_list_on_the_default_printer_from_its_button_and_its_menu_item()
         Dim pdfs = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Directory.CreateDirectory(pdfs)
+        For i = 1 To 90
+            IO.File.WriteAllText(Path.Combine(folder, "n" & i & ".txt"), "")
+        Next
         Open()
         For Each item As ToolStripItem In {frm.printToolStripButton1, frm.PrintToolStripMenuItem}
             Dim before = Directory.GetFiles(pdfs)

@@ -56,13 +56,17 @@ Friend Module Ui
 
     ''' <summary>
     ''' Opens a folder through item (the Open button or menu item), answering OK to the folder
-    ''' dialog and to every message box. Returns the messages shown.
+    ''' dialog, after running chosen if given, and to every message box. Returns the messages shown.
     ''' </summary>
-    Friend Function Open(ByVal item As ToolStripItem, ByVal dialog As FolderBrowserDialog, ByVal folder As String) As List(Of String)
+    Friend Function Open(ByVal item As ToolStripItem, ByVal dialog As FolderBrowserDialog, ByVal folder As String, Optional ByVal chosen As Action = Nothing) As List(Of String)
         Dim messages As New List(Of String)
         dialog.SelectedPath = folder
         Dim t = Answer(Sub(f)
-                           If f.Text <> "Browse For Folder" Then messages.Add(Message(f))
+                           If f.Text <> "Browse For Folder" Then
+                               messages.Add(Message(f))
+                           ElseIf chosen IsNot Nothing Then
+                               chosen()
+                           End If
                            Press(f, "OK")
                        End Sub, repeat:=True)
         item.PerformClick()
