@@ -856,14 +856,15 @@ Public Class FrmPrincipale
         POSY = 20
         POSX = 20
         Try
+            Dim AltezzaRiga As Single = PrintFont.GetHeight(ev.Graphics)
             For Ciclo = RigaPagina To ListBoxLista.Items.Count - 1
-                If Ciclo > RigaPagina AndAlso POSY + PrintFont.GetHeight(ev.Graphics) > Fondo Then
+                If Ciclo > RigaPagina AndAlso POSY + AltezzaRiga > Fondo Then
                     RigaPagina = Ciclo
                     ev.HasMorePages = True
                     Exit Sub
                 End If
                 ev.Graphics.DrawString(ListBoxLista.Items(Ciclo).ToString(), PrintFont, Brushes.Black, CSng(POSX), CSng(POSY), New StringFormat())
-                POSY = POSY + PrintFont.GetHeight(ev.Graphics)
+                POSY = POSY + AltezzaRiga
             Next
             RigaPagina = 0
         Catch ex As Exception
