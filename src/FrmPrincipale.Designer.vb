@@ -40,7 +40,7 @@ Partial Class FrmPrincipale
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EstensionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.InsertToolStripMenuItem11 = New System.Windows.Forms.ToolStripTextBox()
+        Me.InsertToolStripTextBox = New System.Windows.Forms.ToolStripTextBox()
         Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
         Me.AllImagesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem7 = New System.Windows.Forms.ToolStripSeparator()
@@ -183,16 +183,16 @@ Partial Class FrmPrincipale
         '
         'EstensionToolStripMenuItem
         '
-        Me.EstensionToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InsertToolStripMenuItem11, Me.ToolStripSeparator6, Me.AllImagesToolStripMenuItem, Me.ToolStripMenuItem7, Me.BMPToolStripMenuItem, Me.JPGToolStripMenuItem, Me.GIFToolStripMenuItem, Me.PNGToolStripMenuItem, Me.ToolStripMenuItem8, Me.AllTextFilesToolStripMenuItem, Me.ToolStripMenuItem9, Me.TXTToolStripMenuItem, Me.RTFToolStripMenuItem, Me.DOCXToolStripMenuItem, Me.XMLToolStripMenuItem, Me.ToolStripMenuItem10, Me.ALlFilesToolStripMenuItem})
+        Me.EstensionToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InsertToolStripTextBox, Me.ToolStripSeparator6, Me.AllImagesToolStripMenuItem, Me.ToolStripMenuItem7, Me.BMPToolStripMenuItem, Me.JPGToolStripMenuItem, Me.GIFToolStripMenuItem, Me.PNGToolStripMenuItem, Me.ToolStripMenuItem8, Me.AllTextFilesToolStripMenuItem, Me.ToolStripMenuItem9, Me.TXTToolStripMenuItem, Me.RTFToolStripMenuItem, Me.DOCXToolStripMenuItem, Me.XMLToolStripMenuItem, Me.ToolStripMenuItem10, Me.ALlFilesToolStripMenuItem})
         Me.EstensionToolStripMenuItem.Name = "EstensionToolStripMenuItem"
         Me.EstensionToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.EstensionToolStripMenuItem.Text = "&Estension"
         '
-        'InsertToolStripMenuItem11
+        'InsertToolStripTextBox
         '
-        Me.InsertToolStripMenuItem11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.InsertToolStripMenuItem11.Name = "InsertToolStripMenuItem11"
-        Me.InsertToolStripMenuItem11.Size = New System.Drawing.Size(152, 23)
+        Me.InsertToolStripTextBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.InsertToolStripTextBox.Name = "InsertToolStripTextBox"
+        Me.InsertToolStripTextBox.Size = New System.Drawing.Size(152, 23)
         '
         'ToolStripSeparator6
         '
@@ -554,7 +554,7 @@ Partial Class FrmPrincipale
     Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ALlFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents InsertToolStripMenuItem11 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents InsertToolStripTextBox As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents RBmoredir As System.Windows.Forms.RadioButton
     Friend WithEvents RBdir1 As System.Windows.Forms.RadioButton

@@ -61,7 +61,7 @@ Public Class FrmPrincipale
     Private Sub AllImagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllImagesToolStripMenuItem.Click
         AllImagesToolStripMenuItem.Checked = True
         BMPToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         JPGToolStripMenuItem.Checked = False
         GIFToolStripMenuItem.Checked = False
         AllTextFilesToolStripMenuItem.Checked = False
@@ -78,7 +78,7 @@ Public Class FrmPrincipale
         BMPToolStripMenuItem.Checked = True
         Selezionato = "bmp"
         AllImagesToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         JPGToolStripMenuItem.Checked = False
         GIFToolStripMenuItem.Checked = False
         PNGToolStripMenuItem.Checked = False
@@ -95,7 +95,7 @@ Public Class FrmPrincipale
         Selezionato = "jpg"
         AllImagesToolStripMenuItem.Checked = False
         BMPToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         GIFToolStripMenuItem.Checked = False
         PNGToolStripMenuItem.Checked = False
         AllTextFilesToolStripMenuItem.Checked = False
@@ -111,7 +111,7 @@ Public Class FrmPrincipale
         Selezionato = "gif"
         AllImagesToolStripMenuItem.Checked = False
         BMPToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         JPGToolStripMenuItem.Checked = False
         PNGToolStripMenuItem.Checked = False
         AllTextFilesToolStripMenuItem.Checked = False
@@ -127,7 +127,7 @@ Public Class FrmPrincipale
         Selezionato = "png"
         AllImagesToolStripMenuItem.Checked = False
         BMPToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         JPGToolStripMenuItem.Checked = False
         GIFToolStripMenuItem.Checked = False
         AllTextFilesToolStripMenuItem.Checked = False
@@ -143,7 +143,7 @@ Public Class FrmPrincipale
         Selezionato = "testo"
         AllImagesToolStripMenuItem.Checked = False
         BMPToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         JPGToolStripMenuItem.Checked = False
         GIFToolStripMenuItem.Checked = False
         PNGToolStripMenuItem.Checked = False
@@ -159,7 +159,7 @@ Public Class FrmPrincipale
         Selezionato = "txt"
         AllImagesToolStripMenuItem.Checked = False
         BMPToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         JPGToolStripMenuItem.Checked = False
         GIFToolStripMenuItem.Checked = False
         PNGToolStripMenuItem.Checked = False
@@ -175,7 +175,7 @@ Public Class FrmPrincipale
         Selezionato = "rtf"
         AllImagesToolStripMenuItem.Checked = False
         BMPToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         JPGToolStripMenuItem.Checked = False
         GIFToolStripMenuItem.Checked = False
         PNGToolStripMenuItem.Checked = False
@@ -191,7 +191,7 @@ Public Class FrmPrincipale
         Selezionato = "docx"
         AllImagesToolStripMenuItem.Checked = False
         BMPToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         JPGToolStripMenuItem.Checked = False
         GIFToolStripMenuItem.Checked = False
         PNGToolStripMenuItem.Checked = False
@@ -214,7 +214,7 @@ Public Class FrmPrincipale
         TXTToolStripMenuItem.Checked = False
         RTFToolStripMenuItem.Checked = False
         DOCXToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         ALlFilesToolStripMenuItem.Checked = False
     End Sub
 
@@ -223,7 +223,7 @@ Public Class FrmPrincipale
         Selezionato = "tutti"
         AllImagesToolStripMenuItem.Checked = False
         BMPToolStripMenuItem.Checked = False
-        InsertToolStripMenuItem11.BackColor = Color.White
+        InsertToolStripTextBox.BackColor = Color.White
         JPGToolStripMenuItem.Checked = False
         GIFToolStripMenuItem.Checked = False
         PNGToolStripMenuItem.Checked = False
@@ -238,10 +238,10 @@ Public Class FrmPrincipale
     ''' The text box doubles as the typed-extension choice: clicking it selects mode "inserito" and
     ''' turns it yellow. The other filter items turn it back to white.
     ''' </summary>
-    Private Sub InsertToolStripMenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripMenuItem11.Click
-        InsertToolStripMenuItem11.BackColor = Color.Yellow
+    Private Sub InsertToolStripTextBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripTextBox.Click
+        InsertToolStripTextBox.BackColor = Color.Yellow
         Selezionato = "inserito"
-        Testo = Trim(InsertToolStripMenuItem11.Text)
+        Testo = Trim(InsertToolStripTextBox.Text)
         AllImagesToolStripMenuItem.Checked = False
         BMPToolStripMenuItem.Checked = False
         JPGToolStripMenuItem.Checked = False
@@ -714,12 +714,12 @@ Public Class FrmPrincipale
     ''' Enter, LostFocus and TextChanged all refresh Testo, so the value used at listing time is the
     ''' current trimmed text.
     ''' </summary>
-    Private Sub InsertToolStripMenuItem11_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripMenuItem11.Enter
-        Testo = Trim(InsertToolStripMenuItem11.Text)
+    Private Sub InsertToolStripTextBox_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripTextBox.Enter
+        Testo = Trim(InsertToolStripTextBox.Text)
     End Sub
 
-    Private Sub InsertToolStripMenuItem11_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripMenuItem11.LostFocus
-        Testo = Trim(InsertToolStripMenuItem11.Text)
+    Private Sub InsertToolStripTextBox_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripTextBox.LostFocus
+        Testo = Trim(InsertToolStripTextBox.Text)
     End Sub
 
     ''' <summary>
@@ -769,12 +769,12 @@ Public Class FrmPrincipale
         Dirsub = "dir"
         Selezionato = "tutti"
         ' Under Mono a click on the box raises the Click of its hosted TextBox, not its own.
-        AddHandler InsertToolStripMenuItem11.TextBox.Click, AddressOf InsertToolStripMenuItem11_Click
+        AddHandler InsertToolStripTextBox.TextBox.Click, AddressOf InsertToolStripTextBox_Click
 
     End Sub
 
-    Private Sub InsertToolStripMenuItem11_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripMenuItem11.TextChanged
-        Testo = Trim(InsertToolStripMenuItem11.Text)
+    Private Sub InsertToolStripTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertToolStripTextBox.TextChanged
+        Testo = Trim(InsertToolStripTextBox.Text)
 
     End Sub
 

@@ -77,8 +77,8 @@ Public Class ListingTests
     <Fact>
     Public Sub A_typed_extension_lists_that_type_with_or_without_its_dot_and_an_empty_one_lists_nothing()
         For Each typed In {"pdf", " .pdf "}
-            frm.InsertToolStripMenuItem11.Text = typed
-            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.InsertToolStripMenuItem11.TextBox, {EventArgs.Empty})
+            frm.InsertToolStripTextBox.Text = typed
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm.InsertToolStripTextBox.TextBox, {EventArgs.Empty})
             Assert.False(frm.ALlFilesToolStripMenuItem.Checked)
             Assert.Empty(Open())
             Assert.Equal({"i.pdf"}, Listed())
@@ -86,7 +86,7 @@ Public Class ListingTests
         frm.RBmoredir.Checked = True
         Assert.Empty(Open())
         Assert.Equal({"i.pdf", "l.pdf"}, Sorted())
-        frm.InsertToolStripMenuItem11.Text = ""
+        frm.InsertToolStripTextBox.Text = ""
         Assert.Equal({"The estention is empty or null. [2]"}, Open())
         Assert.Empty(Listed())
     End Sub
