@@ -749,7 +749,7 @@ Public Class FrmPrincipale
     ''' list.
     ''' </summary>
     Private Sub FrmPrincipale_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        Dim Risposta As VariantType
+        Dim Risposta As MsgBoxResult
         If salvato = False Then
             Risposta = MsgBox("Save the list?", vbYesNo)
             If Risposta = vbYes Then salva()
@@ -784,10 +784,8 @@ Public Class FrmPrincipale
     ''' </summary>
     Public Function estrai_estensione(ByVal NomeDir As String) As String
         Dim Lettera As String
-        Dim Cont, Cont1, Ciclo As Integer
+        Dim Cont, Cont1 As Integer
         Cont1 = Len(NomeDir)
-        Ciclo = 0
-        Cont = 0
         For Cont = 1 To Cont1
             Lettera = Mid(NomeDir, Cont, 1)
             If Lettera = "." Then
@@ -863,7 +861,7 @@ Public Class FrmPrincipale
                     ev.HasMorePages = True
                     Exit Sub
                 End If
-                ev.Graphics.DrawString(ListBoxLista.Items(Ciclo).ToString(), PrintFont, Brushes.Black, CSng(POSX), CSng(POSY), New StringFormat())
+                ev.Graphics.DrawString(ListBoxLista.Items(Ciclo).ToString(), PrintFont, Brushes.Black, CSng(POSX), POSY, New StringFormat())
                 POSY = POSY + AltezzaRiga
             Next
             RigaPagina = 0
@@ -875,7 +873,7 @@ Public Class FrmPrincipale
     ''' <summary>
     ''' Shows the shared document in a preview dialog sized to the primary screen.
     ''' </summary>
-    Private Sub Prewiev()
+    Private Sub Preview()
 
         Try
             ' The font from FontDialog1 is used only here; FontScelto holds the dialog's Font
@@ -895,7 +893,7 @@ Public Class FrmPrincipale
     End Sub
 
     Private Sub PreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PreviewToolStripMenuItem.Click
-        prewiev()
+        Preview()
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
