@@ -876,8 +876,8 @@ Public Class FrmPrincipale
     Private Sub Preview()
 
         Try
-            ' The font from FontDialog1 is used only here; FontScelto holds the dialog's Font
-            ' object.
+            ' The font from FontDialog1 is used only here; FontScelto holds a copy of the
+            ' dialog's Font.
             If FS Then PrintFont = FontScelto Else PrintFont = New Font("Arial", 8)
             Dim dlg As PrintPreviewDialog = New PrintPreviewDialog
             RemoveHandler pd.PrintPage, AddressOf pd_PrintElenco
