@@ -31,7 +31,7 @@ Public Class FrmPrincipale
     Dim Dirsub As String
     Dim PrintFont As Font
     ''' <summary>
-    ''' One PrintDocument shared by print and preview.
+    ''' One PrintDocument shared by print and preview; Load attaches its PrintPage handler.
     ''' </summary>
     Dim pd As New PrintDocument
     ''' <summary>
@@ -770,6 +770,7 @@ Public Class FrmPrincipale
         Selezionato = "tutti"
         ' Under Mono a click on the box raises the Click of its hosted TextBox, not its own.
         AddHandler InsertToolStripTextBox.TextBox.Click, AddressOf InsertToolStripTextBox_Click
+        AddHandler pd.PrintPage, AddressOf pd_PrintElenco
 
     End Sub
 
@@ -825,15 +826,12 @@ Public Class FrmPrincipale
 
 
     ''' <summary>
-    ''' Always prints with Arial 8, whatever font was chosen. The PrintPage handler is attached to
-    ''' the shared pd once, whatever the number of calls. Errors are shown in a message box with the
-    ''' stack trace.
+    ''' Always prints with Arial 8, whatever font was chosen. Errors are shown in a message box
+    ''' with the stack trace.
     ''' </summary>
     Private Sub print()
         Try
             PrintFont = New Font("Arial", 8)
-            RemoveHandler pd.PrintPage, AddressOf pd_PrintElenco
-            AddHandler pd.PrintPage, AddressOf pd_PrintElenco
             pd.Print()
         Catch ex As Exception
             MessageBox.Show(ex.Message + Environment.NewLine + ex.StackTrace)
@@ -880,8 +878,6 @@ Public Class FrmPrincipale
             ' dialog's Font.
             If FS Then PrintFont = FontScelto Else PrintFont = New Font("Arial", 8)
             Dim dlg As PrintPreviewDialog = New PrintPreviewDialog
-            RemoveHandler pd.PrintPage, AddressOf pd_PrintElenco
-            AddHandler pd.PrintPage, AddressOf pd_PrintElenco
             dlg.Document = pd
             dlg.Height = Screen.PrimaryScreen.Bounds.Height
             dlg.Width = Screen.PrimaryScreen.Bounds.Width
