@@ -869,7 +869,8 @@ Public Class FrmPrincipale
     End Sub
 
     ''' <summary>
-    ''' Shows the shared document in a preview dialog sized to the primary screen.
+    ''' Shows the shared document in a preview dialog sized to the primary screen. Mono's preview
+    ''' keeps its own PrintController on the document, so the document's own is given back after it.
     ''' </summary>
     Private Sub Preview()
 
@@ -877,11 +878,13 @@ Public Class FrmPrincipale
             ' The font from FontDialog1 is used only here; FontScelto holds a copy of the
             ' dialog's Font.
             If FS Then PrintFont = FontScelto Else PrintFont = New Font("Arial", 8)
+            Dim Controllo As Drawing.Printing.PrintController = pd.PrintController
             Dim dlg As PrintPreviewDialog = New PrintPreviewDialog
             dlg.Document = pd
             dlg.Height = Screen.PrimaryScreen.Bounds.Height
             dlg.Width = Screen.PrimaryScreen.Bounds.Width
             dlg.ShowDialog()
+            pd.PrintController = Controllo
         Catch ex As Exception
             MessageBox.Show(ex.Message + Environment.NewLine + ex.StackTrace)
         End Try

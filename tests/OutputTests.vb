@@ -123,16 +123,23 @@ Public Class OutputTests
     End Sub
 
     <Fact>
-    Public Sub Print_puts_the_list_on_the_default_printer_from_its_button_and_its_menu_item()
+    Public Sub Print_puts_the_list_on_the_default_printer_from_its_button_and_its_menu_item_also_after_a_preview()
         Dim pdfs = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Directory.CreateDirectory(pdfs)
         For i = 1 To 90
             IO.File.WriteAllText(Path.Combine(folder, "n" & i & ".txt"), "")
         Next
         Open()
-        For Each item As ToolStripItem In {frm.printToolStripButton1, frm.PrintToolStripMenuItem}
+        For Each item As ToolStripItem In {frm.printToolStripButton1, frm.PrintToolStripMenuItem, frm.PreviewToolStripMenuItem}
             Dim before = Directory.GetFiles(pdfs)
-            item.PerformClick()
+            If item Is frm.PreviewToolStripMenuItem Then
+                ' A preview of the same document, closed, then the button.
+                Ui.Answer(Sub(f) f.Close())
+                item.PerformClick()
+                frm.printToolStripButton1.PerformClick()
+            Else
+                item.PerformClick()
+            End If
             Dim printed As String = Nothing
             For i = 1 To 120
                 printed = Directory.GetFiles(pdfs).Except(before).FirstOrDefault()
